@@ -1,0 +1,164 @@
+Public Class Form1
+    Sub UnloadForm(ByVal f As String, Optional keepOriginal As Boolean = True)
+
+        For Each AllForms As Form2 In Forms
+            AllForms.Close()
+        Next
+
+
+    End Sub
+
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+
+    End Sub
+
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+
+    End Sub
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' A transparent label shows its parent's background, so the labels are moved onto the
+        ' picture. Their locations then count from PictureBox2's origin at (-4, 3).
+        labDeltaType.Parent = PictureBox2
+        labMVType.Parent = PictureBox2
+
+        With cboType
+            .Items.Clear()
+            .Items.Add("Equity")
+            .Items.Add("Futures")
+            .Items.Add("FX")
+            .SelectedIndex = 0
+        End With
+        With cboType2
+            .Items.Clear()
+            .Items.Add("Equity")
+            .Items.Add("Futures")
+            .Items.Add("FX")
+            .Items.Add("ALL")
+            ' Setting SelectedIndex raises SelectedIndexChanged, which writes the grid header text
+            ' at load.
+            .SelectedIndex = 0
+        End With
+    End Sub
+
+    Private Sub cboType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType.SelectedIndexChanged
+
+        DataGridView1.Columns(3).HeaderText = cboType.Text + " Delta"
+
+    End Sub
+
+    Private Sub btLoad_Click_2(sender As Object, e As EventArgs) Handles btLoad.Click
+        Static i As Integer = 1
+        Dim ll As Form2 = New Form2
+
+        ll.labCount.Text = Format(i, "##0")
+        ' Forms and Index1 are grown together and share the index i; slot 0 is never filled, so
+        ' the loops start at 1.
+        ReDim Preserve Forms(i), Index1(i)
+
+        Forms(i) = ll
+        Index1(1) = True
+        ll.Show()
+        btLoad.Enabled = False
+    End Sub
+
+    Private Sub btCloseAll_Click_1(sender As Object, e As EventArgs) Handles btCloseAll.Click
+        Dim i As Integer
+
+        For i = 1 To UBound(Forms)
+            If Index1(i) Then
+                Forms(i).Close()
+            End If
+        Next
+
+    End Sub
+
+    Private Sub btSum_Click_1(sender As Object, e As EventArgs) Handles btSum.Click
+        Dim iCount As Integer = UBound(Forms)
+        Dim i As Integer
+        Dim p As Form2
+        ' Row 0 stays unused; rows 1 to vv hold one window each, and vv never exceeds iCount.
+        Dim data(iCount + 1, 3) As Object
+        Dim eqDelta, fxDelta As Double, vv As Integer
+        Dim mvTyp, deltaTyp As String
+
+
+        ' Whatever the names say, eqDelta sums market value and fxDelta sums delta across all
+        ' windows.
+        eqDelta = 0
+        fxDelta = 0
+        mvTyp = cboType2.Text
+        deltaTyp = cboType.Text
+        vv = 0
+
+        For i = 1 To iCount
+            If Index1(i) Then
+                p = Forms(i)
+                Dim vMv, vDelta As Double
+                vMv = 0
+                vDelta = 0
+                ' A window whose type does not match still gets a row, with 0 for that value.
+                Select Case mvTyp
+                    Case "ALL"
+                        Dim mv = p.cboType.Text
+                        Select Case mv
+                            Case "Equity"
+                                ' Commas are stripped because Val stops at the first character it
+                                ' cannot read, so "1,234.5" would give 1 instead of 1234.5. Empty
+                                ' text gives 0.
+                                vMv = Val(Replace(p.eqMarketValue.Text, ",", ""))
+                            Case "Futures"
+                                vMv = Val(Replace(p.fuMarketValue.Text, ",", ""))
+                            Case "FX"
+                                vMv = Val(Replace(p.fxMarketValue.Text, ",", ""))
+                        End Select
+                    Case "Equity"
+                        If p.cboType.Text = mvTyp Then vMv = Val(Replace(p.eqMarketValue.Text, ",", ""))
+                    Case "Futures"
+                        If p.cboType.Text = mvTyp Then vMv = Val(Replace(p.fuMarketValue.Text, ",", ""))
+                    Case "FX"
+                        If p.cboType.Text = mvTyp Then vMv = Val(Replace(p.fxMarketValue.Text, ",", ""))
+                End Select
+                Select Case deltaTyp
+                    Case "Equity"
+                        If p.cboType.Text = deltaTyp Then vDelta = Val(Replace(p.eqDeltaShares.Text, ",", ""))
+                    Case "Futures"
+                        If p.cboType.Text = deltaTyp Then vDelta = Val(Replace(p.fuDeltaContracts.Text, ",", ""))
+                    Case "FX"
+                        If p.cboType.Text = deltaTyp Then vDelta = Val(Replace(p.fxSpotDeltaAmount.Text, ",", ""))
+                End Select
+                vv = vv + 1
+                data(vv, 0) = Format(i, "##0")
+                ' Values are rounded to two decimals with no thousands separator: 1234.567 becomes
+                ' "1234.57".
+                data(vv, 1) = Format(vMv, "###0.##")
+                data(vv, 2) = Format(vDelta, "###0.##")
+                eqDelta = eqDelta + vMv
+                fxDelta = fxDelta + vDelta
+            End If
+        Next i
+        With DataGridView1
+            Dim v1, v2 As String
+            ' The totals are built from unrounded values, so they can differ from the sum of the
+            ' rounded rows in the last digit.
+            v1 = Format(eqDelta, "###0.##")
+            v2 = Format(fxDelta, "###0.##")
+
+            .Rows.Clear()
+
+            .Rows.Add({"", "All", v1, v2})
+            For i = 1 To vv
+                .Rows.Add({"", data(i, 0), data(i, 1), data(i, 2)})
+
+            Next
+        End With
+
+    End Sub
+
+    Private Sub cboType2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType2.SelectedIndexChanged
+
+        DataGridView1.Columns(2).HeaderText = cboType2.Text + " MV"
+
+
+    End Sub
+End Class
