@@ -756,7 +756,7 @@ L2:
         Dim txtQ1 As String = Me.txtQ.Text
 
         ' Following three variables used to set the calendar
-        Dim savedWholeDay As Integer = Day(MonthCalendar1.SelectionStart.ToString)
+        Dim savedWholeDay As Integer = DateAndTime.Day(MonthCalendar1.SelectionStart.ToString)
         Dim savedTheMonth As Integer = Month(MonthCalendar1.SelectionStart.ToString)
         Dim savedTheYear As Integer = Year(MonthCalendar1.SelectionStart.ToString)
 
