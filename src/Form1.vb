@@ -65,8 +65,10 @@ Public Class Form1
     Private Sub btCloseAll_Click_1(sender As Object, e As EventArgs) Handles btCloseAll.Click
         Dim i As Integer
 
+        If Forms Is Nothing Then Exit Sub
         For i = 1 To UBound(Forms)
-            If Index1(i) Then
+            ' Closing the last open window shrinks both arrays back to one element mid-loop.
+            If i <= UBound(Index1) AndAlso Index1(i) Then
                 Forms(i).Close()
             End If
         Next
@@ -74,7 +76,7 @@ Public Class Form1
     End Sub
 
     Private Sub btSum_Click_1(sender As Object, e As EventArgs) Handles btSum.Click
-        Dim iCount As Integer = UBound(Forms)
+        Dim iCount As Integer = If(Forms Is Nothing, 0, UBound(Forms))
         Dim i As Integer
         Dim p As Form2
         ' Row 0 stays unused; rows 1 to vv hold one window each, and vv never exceeds iCount.
