@@ -32,18 +32,8 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub CloseAllClosesEveryWindow()
-        Dim w1 = LoadWindow()
-        w1.Clone2.PerformClick()
-        Dim w2 = Option1.Forms(2)
-        Main.btCloseAll.PerformClick()
-        Assert.True(w1.IsDisposed)
-        Assert.True(w2.IsDisposed)
-        Assert.True(Main.btLoad.Enabled)
-    End Sub
-
-    <Fact>
-    Public Sub CloseAllAfterTheLastWindowWasClosedByHand()
+    Public Sub CloseAllClosesEveryOpenWindow()
+        ' Window 3 is closed by hand first, so closing window 2 shrinks the arrays mid-loop.
         Dim w1 = LoadWindow()
         w1.Clone2.PerformClick()
         Dim w2 = Option1.Forms(2)
