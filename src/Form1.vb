@@ -1,8 +1,9 @@
 Public Class Form1
     Sub UnloadForm(ByVal f As String, Optional keepOriginal As Boolean = True)
 
+        ' Slot 0 of Forms is never filled.
         For Each AllForms As Form2 In Forms
-            AllForms.Close()
+            If AllForms IsNot Nothing Then AllForms.Close()
         Next
 
 

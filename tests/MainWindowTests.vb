@@ -46,6 +46,17 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub UnloadFormClosesEveryLoadedWindow()
+        Dim w1 = LoadWindow()
+        w1.Clone2.PerformClick()
+        Dim w2 = Option1.Forms(2)
+        Main.UnloadForm("")
+        Assert.True(w1.IsDisposed)
+        Assert.True(w2.IsDisposed)
+        Assert.True(Main.btLoad.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub CloseAllAndSumBeforeAnyWindow()
         Main.btCloseAll.PerformClick()
         Main.btSum.PerformClick()
