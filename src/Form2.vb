@@ -499,9 +499,9 @@ Public Class Form2
         ' Black's formula for futures options
         On Error GoTo L2
         If f <= 0 Or K = 0 Then Exit Function
-        ' A volatility of 0.01 (1 Vol %) or less is replaced by a near-zero value, so such inputs
-        ' price as almost deterministic.
-        If sig <= 0.01 Then sig = 0.0000001
+        ' A volatility of 0 or less is replaced by a near-zero value, so such inputs price as
+        ' almost deterministic.
+        If sig <= 0 Then sig = 0.0000001
         If t <= 0 Then t = 0.0000001
         ' With f = K = 100, sig = 0.25 and t = 1: d1 = 0.03125 / 0.25 = 0.125, and d2 = -0.125.
         If sig > 0.00000001 Then d1 = (Math.Log(f / K) + sig ^ 2 * t / 2) / (sig * t ^ 0.5) Else d1 = 10
