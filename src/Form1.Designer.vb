@@ -32,10 +32,10 @@ Partial Class Form1
         Column3 = New DataGridViewTextBoxColumn()
         Column4 = New DataGridViewTextBoxColumn()
         PictureBox2 = New PictureBox()
-        cboType = New ComboBox()
+        cboDeltaType = New ComboBox()
         labDeltaType = New Label()
         labMVType = New Label()
-        cboType2 = New ComboBox()
+        cboMVType = New ComboBox()
         CType(DataGridView1, ComponentModel.ISupportInitialize).BeginInit()
         CType(PictureBox2, ComponentModel.ISupportInitialize).BeginInit()
         SuspendLayout()
@@ -117,14 +117,14 @@ Partial Class Form1
         PictureBox2.TabIndex = 5
         PictureBox2.TabStop = False
         ' 
-        ' cboType
+        ' cboDeltaType
         ' 
-        cboType.Font = New Font("Segoe UI", 10.8F, FontStyle.Bold, GraphicsUnit.Point)
-        cboType.FormattingEnabled = True
-        cboType.Location = New Point(165, 306)
-        cboType.Name = "cboType"
-        cboType.Size = New Size(115, 33)
-        cboType.TabIndex = 43
+        cboDeltaType.Font = New Font("Segoe UI", 10.8F, FontStyle.Bold, GraphicsUnit.Point)
+        cboDeltaType.FormattingEnabled = True
+        cboDeltaType.Location = New Point(165, 306)
+        cboDeltaType.Name = "cboDeltaType"
+        cboDeltaType.Size = New Size(115, 33)
+        cboDeltaType.TabIndex = 43
         ' 
         ' labDeltaType
         ' 
@@ -146,14 +146,14 @@ Partial Class Form1
         labMVType.TabIndex = 46
         labMVType.Text = "MV Type"
         ' 
-        ' cboType2
+        ' cboMVType
         ' 
-        cboType2.Font = New Font("Segoe UI", 10.8F, FontStyle.Bold, GraphicsUnit.Point)
-        cboType2.FormattingEnabled = True
-        cboType2.Location = New Point(12, 306)
-        cboType2.Name = "cboType2"
-        cboType2.Size = New Size(115, 33)
-        cboType2.TabIndex = 45
+        cboMVType.Font = New Font("Segoe UI", 10.8F, FontStyle.Bold, GraphicsUnit.Point)
+        cboMVType.FormattingEnabled = True
+        cboMVType.Location = New Point(12, 306)
+        cboMVType.Name = "cboMVType"
+        cboMVType.Size = New Size(115, 33)
+        cboMVType.TabIndex = 45
         ' 
         ' Form1
         ' 
@@ -162,9 +162,9 @@ Partial Class Form1
         BackColor = SystemColors.ActiveCaption
         ClientSize = New Size(294, 599)
         Controls.Add(labMVType)
-        Controls.Add(cboType2)
+        Controls.Add(cboMVType)
         Controls.Add(labDeltaType)
-        Controls.Add(cboType)
+        Controls.Add(cboDeltaType)
         Controls.Add(DataGridView1)
         Controls.Add(btSum)
         Controls.Add(btCloseAll)
@@ -184,12 +184,12 @@ Partial Class Form1
     Friend WithEvents btSum As Button
     Friend WithEvents DataGridView1 As DataGridView
     Friend WithEvents PictureBox2 As PictureBox
-    Friend WithEvents cboType As ComboBox
+    Friend WithEvents cboDeltaType As ComboBox
     Friend WithEvents labDeltaType As Label
     Friend WithEvents Column1 As DataGridViewTextBoxColumn
     Friend WithEvents Column2 As DataGridViewTextBoxColumn
     Friend WithEvents Column3 As DataGridViewTextBoxColumn
     Friend WithEvents Column4 As DataGridViewTextBoxColumn
     Friend WithEvents labMVType As Label
-    Friend WithEvents cboType2 As ComboBox
+    Friend WithEvents cboMVType As ComboBox
 End Class

@@ -23,14 +23,14 @@ Public Class Form1
         labDeltaType.Parent = PictureBox2
         labMVType.Parent = PictureBox2
 
-        With cboType
+        With cboDeltaType
             .Items.Clear()
             .Items.Add("Equity")
             .Items.Add("Futures")
             .Items.Add("FX")
             .SelectedIndex = 0
         End With
-        With cboType2
+        With cboMVType
             .Items.Clear()
             .Items.Add("Equity")
             .Items.Add("Futures")
@@ -42,24 +42,24 @@ Public Class Form1
         End With
     End Sub
 
-    Private Sub cboType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType.SelectedIndexChanged
+    Private Sub cboDeltaType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboDeltaType.SelectedIndexChanged
 
-        DataGridView1.Columns(3).HeaderText = cboType.Text + " Delta"
+        DataGridView1.Columns(3).HeaderText = cboDeltaType.Text + " Delta"
 
     End Sub
 
     Private Sub btLoad_Click_2(sender As Object, e As EventArgs) Handles btLoad.Click
         Static i As Integer = 1
-        Dim ll As Form2 = New Form2
+        Dim F As New Form2
 
-        ll.labCount.Text = Format(i, "##0")
+        F.labCount.Text = Format(i, "##0")
         ' Forms and Index1 are grown together and share the index i; slot 0 is never filled, so
         ' the loops start at 1.
         ReDim Preserve Forms(i), Index1(i)
 
-        Forms(i) = ll
-        Index1(1) = True
-        ll.Show()
+        Forms(i) = F
+        Index1(i) = True
+        F.Show()
         btLoad.Enabled = False
     End Sub
 
@@ -80,19 +80,17 @@ Public Class Form1
         Dim iCount As Integer = If(Forms Is Nothing, 0, UBound(Forms))
         Dim i As Integer
         Dim p As Form2
-        ' Row 0 stays unused; rows 1 to vv hold one window each, and vv never exceeds iCount.
+        ' Row 0 stays unused; rows 1 to nRows hold one window each, and nRows never exceeds iCount.
         Dim data(iCount + 1, 3) As Object
-        Dim eqDelta, fxDelta As Double, vv As Integer
+        Dim totalMv, totalDelta As Double, nRows As Integer
         Dim mvTyp, deltaTyp As String
 
 
-        ' Whatever the names say, eqDelta sums market value and fxDelta sums delta across all
-        ' windows.
-        eqDelta = 0
-        fxDelta = 0
-        mvTyp = cboType2.Text
-        deltaTyp = cboType.Text
-        vv = 0
+        totalMv = 0
+        totalDelta = 0
+        mvTyp = cboMVType.Text
+        deltaTyp = cboDeltaType.Text
+        nRows = 0
 
         For i = 1 To iCount
             If Index1(i) Then
@@ -103,8 +101,7 @@ Public Class Form1
                 ' A window whose type does not match still gets a row, with 0 for that value.
                 Select Case mvTyp
                     Case "ALL"
-                        Dim mv = p.cboType.Text
-                        Select Case mv
+                        Select Case p.cboType.Text
                             Case "Equity"
                                 ' Commas are stripped because Val stops at the first character it
                                 ' cannot read, so "1,234.5" would give 1 instead of 1234.5. Empty
@@ -130,27 +127,23 @@ Public Class Form1
                     Case "FX"
                         If p.cboType.Text = deltaTyp Then vDelta = Val(Replace(p.fxSpotDeltaAmount.Text, ",", ""))
                 End Select
-                vv = vv + 1
-                data(vv, 0) = Format(i, "##0")
+                nRows = nRows + 1
+                data(nRows, 0) = Format(i, "##0")
                 ' Values are rounded to two decimals with no thousands separator: 1234.567 becomes
                 ' "1234.57".
-                data(vv, 1) = Format(vMv, "###0.##")
-                data(vv, 2) = Format(vDelta, "###0.##")
-                eqDelta = eqDelta + vMv
-                fxDelta = fxDelta + vDelta
+                data(nRows, 1) = Format(vMv, "###0.##")
+                data(nRows, 2) = Format(vDelta, "###0.##")
+                totalMv = totalMv + vMv
+                totalDelta = totalDelta + vDelta
             End If
         Next i
         With DataGridView1
-            Dim v1, v2 As String
-            ' The totals are built from unrounded values, so they can differ from the sum of the
-            ' rounded rows in the last digit.
-            v1 = Format(eqDelta, "###0.##")
-            v2 = Format(fxDelta, "###0.##")
-
             .Rows.Clear()
 
-            .Rows.Add({"", "All", v1, v2})
-            For i = 1 To vv
+            ' The totals are built from unrounded values, so they can differ from the sum of the
+            ' rounded rows in the last digit.
+            .Rows.Add({"", "All", Format(totalMv, "###0.##"), Format(totalDelta, "###0.##")})
+            For i = 1 To nRows
                 .Rows.Add({"", data(i, 0), data(i, 1), data(i, 2)})
 
             Next
@@ -158,9 +151,9 @@ Public Class Form1
 
     End Sub
 
-    Private Sub cboType2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType2.SelectedIndexChanged
+    Private Sub cboMVType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboMVType.SelectedIndexChanged
 
-        DataGridView1.Columns(2).HeaderText = cboType2.Text + " MV"
+        DataGridView1.Columns(2).HeaderText = cboMVType.Text + " MV"
 
 
     End Sub

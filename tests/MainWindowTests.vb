@@ -4,18 +4,18 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartFillsTheTypesAndHeaders()
         Assert.Equal("Option Pricer", Main.Text)
-        Assert.Equal({"Equity", "Futures", "FX", "ALL"}, Main.cboType2.Items.Cast(Of String)())
-        Assert.Equal({"Equity", "Futures", "FX"}, Main.cboType.Items.Cast(Of String)())
-        Assert.Equal("Equity", Main.cboType2.Text)
-        Assert.Equal("Equity", Main.cboType.Text)
+        Assert.Equal({"Equity", "Futures", "FX", "ALL"}, Main.cboMVType.Items.Cast(Of String)())
+        Assert.Equal({"Equity", "Futures", "FX"}, Main.cboDeltaType.Items.Cast(Of String)())
+        Assert.Equal("Equity", Main.cboMVType.Text)
+        Assert.Equal("Equity", Main.cboDeltaType.Text)
         Assert.Equal("Equity MV", Main.DataGridView1.Columns(2).HeaderText)
         Assert.Equal("Equity Delta", Main.DataGridView1.Columns(3).HeaderText)
     End Sub
 
     <Fact>
     Public Sub ChoosingATypeRelabelsItsColumn()
-        Main.cboType2.SelectedIndex = 3
-        Main.cboType.SelectedIndex = 2
+        Main.cboMVType.SelectedIndex = 3
+        Main.cboDeltaType.SelectedIndex = 2
         Assert.Equal("ALL MV", Main.DataGridView1.Columns(2).HeaderText)
         Assert.Equal("FX Delta", Main.DataGridView1.Columns(3).HeaderText)
     End Sub
@@ -78,14 +78,14 @@ Public Class MainWindowTests
         w1.cboType.SelectedIndex = 0
         w1.txtSpot.Text = "150"
 
-        Main.cboType2.SelectedIndex = 3
+        Main.cboMVType.SelectedIndex = 3
         Main.btSum.PerformClick()
         Assert.Equal({"All", "55000", "100"}, Cells(0))
         Assert.Equal({"1", "5000", "100"}, Cells(1))
         Assert.Equal({"2", "50000", "0"}, Cells(2))
 
-        Main.cboType2.SelectedIndex = 1
-        Main.cboType.SelectedIndex = 1
+        Main.cboMVType.SelectedIndex = 1
+        Main.cboDeltaType.SelectedIndex = 1
         Main.btSum.PerformClick()
         Assert.Equal({"All", "50000", "1"}, Cells(0))
         Assert.Equal({"1", "0", "0"}, Cells(1))
