@@ -13,8 +13,7 @@ Public Class Form2
     ''' picture sits at or beside its panel's origin.
     ''' </summary>
     Private Sub setup_Colors()
-        Dim AssetACT As String = cboType.Text
-        Select Case AssetACT
+        Select Case cboType.Text
             Case "Equity"
 
                 MonthCalendar1.TitleForeColor = Color.Black
@@ -336,9 +335,9 @@ Public Class Form2
     ''' </summary>
     Sub Pricer()
 
-        Dim s, X, t, ts, r, q, sig, cost, deltav, ivd, ivv, df, f, deltasg, mktval As Double
+        Dim s, X, t, ts, r, q, sig, cost, deltav, fwdDelta, fwdDeltaAmount, df, f, deltasg, mktval As Double
         Dim shares As Double
-        Dim PW As String
+        Dim PutOrCall As String
         Dim w, sf As Integer
 
         ' Val reads the leading number and ignores the rest, always with '.' as the decimal point
@@ -355,27 +354,24 @@ Public Class Form2
         sig = Val(txtVol.Text) * 0.01
         ' w signs the delta by option type (call +1, put -1) and sf by side (buy +1, sell -1).
         ' Both pricing functions return deltas as non-negative numbers.
-        Select Case radCall.Checked
-            Case True
-                PW = "C"
-                w = 1
-            Case False
-                PW = "P"
-                w = -1
-        End Select
-        Select Case radBuy.Checked
-            Case True
-                sf = 1
-            Case False
-                sf = -1
-        End Select
-        Dim AssetACT As String = cboType.Text
-        Select Case AssetACT
+        If radCall.Checked Then
+            PutOrCall = "C"
+            w = 1
+        Else
+            PutOrCall = "P"
+            w = -1
+        End If
+        If radBuy.Checked Then
+            sf = 1
+        Else
+            sf = -1
+        End If
+        Select Case cboType.Text
             Case "Equity"
 
 
-                cost = BlackScholes("pr", PW, s, X, t, ts, r, q, sig)
-                deltav = BlackScholes("d", PW, s, X, t, ts, r, q, sig)
+                cost = BlackScholes("pr", PutOrCall, s, X, t, ts, r, q, sig)
+                deltav = BlackScholes("d", PutOrCall, s, X, t, ts, r, q, sig)
                 shares = Val(txtQ.Text)
                 If shares < 0 Then
                     txtQ.ForeColor = Color.FromArgb(255, 0, 0)
@@ -417,8 +413,8 @@ Public Class Form2
                 Else
                     txtQ.ForeColor = Color.FromArgb(0, 0, 0)
                 End If
-                cost = Option_on_Futures("pr", PW, s, X, sig, df, t, ts)
-                deltav = Option_on_Futures("d", PW, s, X, sig, df, t, ts)
+                cost = Option_on_Futures("pr", PutOrCall, s, X, sig, df, t, ts)
+                deltav = Option_on_Futures("d", PutOrCall, s, X, sig, df, t, ts)
                 mktval = cost * q * shares * sf
                 deltasg = w * deltav * shares * sf
                 fuPrice.Text = Format(cost, "#####.####")
@@ -443,12 +439,12 @@ Public Class Form2
                     s = 1 / s
                     X = 1 / X
                 End If
-                cost = BlackScholes("pr", PW, s, X, t, ts, r, q, sig)
-                deltav = BlackScholes("d", PW, s, X, t, ts, r, q, sig)
+                cost = BlackScholes("pr", PutOrCall, s, X, t, ts, r, q, sig)
+                deltav = BlackScholes("d", PutOrCall, s, X, t, ts, r, q, sig)
                 ' Dividing out exp(-q*ts) turns the spot delta into the forward delta, CND(±d1).
                 ' It is a positive multiple of deltav, so both amounts share a sign, and the
                 ' forward delta amount can be coloured from deltasg.
-                ivd = deltav / Math.Exp(-q * ts)
+                fwdDelta = deltav / Math.Exp(-q * ts)
                 shares = Val(txtQ.Text)
                 If shares < 0 Then
                     txtQ.ForeColor = Color.FromArgb(255, 0, 0)
@@ -464,7 +460,7 @@ Public Class Form2
                 End If
                 mktval = cost * shares * sf
                 deltasg = w * deltav * shares * sf
-                ivv = w * ivd * shares * sf
+                fwdDeltaAmount = w * fwdDelta * shares * sf
                 fxPrice.Text = Format(cost, "#####.######")
                 fxMarketValue.Text = Format(mktval, "##,###,###.##")
                 If mktval < 0 Then
@@ -479,8 +475,8 @@ Public Class Form2
                 Else
                     fxSpotDeltaAmount.ForeColor = Color.FromArgb(0, 0, 0)
                 End If
-                fxForwardDelta.Text = Format(ivd, "#.###")
-                fxForwardDeltaAmount.Text = Format(ivv, "###,###.##")
+                fxForwardDelta.Text = Format(fwdDelta, "#.###")
+                fxForwardDeltaAmount.Text = Format(fwdDeltaAmount, "###,###.##")
                 If deltasg < 0 Then
                     fxForwardDeltaAmount.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
@@ -549,9 +545,9 @@ L2:
                 If UCase(Phi) = "C" Then
                     ' Delta carries the discount exp(-q*ts); Pricer divides it back out to get the
                     ' FX forward delta.
-                    BlackScholes = Math.Exp((-q) * ts) * CND(d1)
+                    BlackScholes = Math.Exp(-q * ts) * CND(d1)
                 Else
-                    BlackScholes = Math.Exp((-q) * ts) * CND(-d1)
+                    BlackScholes = Math.Exp(-q * ts) * CND(-d1)
                 End If
             Case Else
                 BlackScholes = 0
@@ -655,8 +651,7 @@ L2:
 
         If labNSett.Text = "nSett" Then labNSett.Text = ""
 
-        Dim AssetACT As String = cboType.Text
-        Select Case AssetACT
+        Select Case cboType.Text
             Case "Equity"
 
                 txtStrike.Text = "100"
@@ -696,7 +691,6 @@ L2:
     ''' </summary>
     Private Sub cboType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType.SelectedIndexChanged
         setup_Colors()
-        Dim AssetACT As String = cboType.Text
         panEquity.Location = New Point(1000, 0)
         panFutures.Location = New Point(1600, 0)
         panFx.Location = New Point(2200, 0)
@@ -706,7 +700,7 @@ L2:
         labSpot.Text = "Spot"
 
 
-        Select Case AssetACT
+        Select Case cboType.Text
             Case "Equity"
                 radSettlement.Text = "Settlement"
                 labR.Text = "Int Rate %"
