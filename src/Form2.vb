@@ -622,10 +622,9 @@ L2:
     Public Sub Set_Initial_Values()
 
         'The text is merely a place holder so set initial values 
-        Dim ClickedMonthFrm, TheMonthFrm As Integer
-        Dim suffix, WholeWord_Frm, ThisYear_Frm As String
-        Dim MyDate As Date
-        Dim edate As String
+        Dim ClickedDayFrm, TheMonthFrm As Integer
+        Dim dayPart, ShortMonth_Frm, ThisYear_Frm As String
+        Dim edate As Date
 
         ' Only on first use, today is taken from the calendar selection. It is written as
         ' dd-Mon-yyyy using the first three letters of the culture's month name. This is the same
@@ -633,15 +632,14 @@ L2:
         If labToday.Text = "labToday" Then
             radToday.Checked = True
 
-            MyDate = Me.MonthCalendar1.SelectionStart
-            edate = MyDate.ToString
+            edate = Me.MonthCalendar1.SelectionStart
             TodayDate = edate
-            ClickedMonthFrm = (DateAndTime.Day(edate))
-            TheMonthFrm = (DateAndTime.Month(edate))
+            ClickedDayFrm = DateAndTime.Day(edate)
+            TheMonthFrm = DateAndTime.Month(edate)
             ThisYear_Frm = Format(DateAndTime.Year(edate), "0000")
-            WholeWord_Frm = Mid(MonthName(TheMonthFrm, False), 1, 3)
-            suffix = Format(ClickedMonthFrm, "00")
-            labToday.Text = suffix & "-" & WholeWord_Frm & "-" & ThisYear_Frm
+            ShortMonth_Frm = Mid(MonthName(TheMonthFrm, False), 1, 3)
+            dayPart = Format(ClickedDayFrm, "00")
+            labToday.Text = dayPart & "-" & ShortMonth_Frm & "-" & ThisYear_Frm
         End If
         If labExpiry.Text = "labExpiry" Then labExpiry.Text = ""
 
@@ -750,9 +748,9 @@ L2:
         Dim txtQ1 As String = Me.txtQ.Text
 
         ' Following three variables used to set the calendar
-        Dim savedWholeDay As Integer = DateAndTime.Day(MonthCalendar1.SelectionStart.ToString)
-        Dim savedTheMonth As Integer = Month(MonthCalendar1.SelectionStart.ToString)
-        Dim savedTheYear As Integer = Year(MonthCalendar1.SelectionStart.ToString)
+        Dim savedTheDay As Integer = DateAndTime.Day(MonthCalendar1.SelectionStart)
+        Dim savedTheMonth As Integer = Month(MonthCalendar1.SelectionStart)
+        Dim savedTheYear As Integer = Year(MonthCalendar1.SelectionStart)
 
 
         Dim eqPrice1 As String = Me.eqPrice.Text
@@ -848,8 +846,8 @@ L2:
 
             ' Setting the selection in code does not raise DateSelected, so the copied date labels
             ' and day counts are kept as they are.
-            .MonthCalendar1.SelectionStart = New Date(savedTheYear, savedTheMonth, savedWholeDay)
-            .MonthCalendar1.SelectionEnd = New Date(savedTheYear, savedTheMonth, savedWholeDay)
+            .MonthCalendar1.SelectionStart = New Date(savedTheYear, savedTheMonth, savedTheDay)
+            .MonthCalendar1.SelectionEnd = New Date(savedTheYear, savedTheMonth, savedTheDay)
         End With
     End Sub
 
@@ -906,26 +904,26 @@ L2:
     ''' parent, so only one is. An empty expiry or settlement counts as today, giving 0 days.
     ''' </summary>
     Private Sub MonthCalendar1_DateSelected(sender As Object, e As DateRangeEventArgs) Handles MonthCalendar1.DateSelected
-        Dim edate As String
-        Dim ClickedMonthFrm, TheMonthFrm As Integer
-        Dim WholeWord_Frm, ThisYear_Frm, suffix As String
+        Dim edate As Date
+        Dim ClickedDayFrm, TheMonthFrm As Integer
+        Dim ShortMonth_Frm, ThisYear_Frm, dayPart As String
 
-        edate = Me.MonthCalendar1.SelectionStart.ToString
-        ClickedMonthFrm = (DateAndTime.Day(edate))
-        TheMonthFrm = (DateAndTime.Month(edate))
+        edate = Me.MonthCalendar1.SelectionStart
+        ClickedDayFrm = DateAndTime.Day(edate)
+        TheMonthFrm = DateAndTime.Month(edate)
         ThisYear_Frm = Format(DateAndTime.Year(edate), "0000")
-        WholeWord_Frm = Mid(MonthName(TheMonthFrm, False), 1, 3)
-        suffix = Format(ClickedMonthFrm, "00")
+        ShortMonth_Frm = Mid(MonthName(TheMonthFrm, False), 1, 3)
+        dayPart = Format(ClickedDayFrm, "00")
 
         If radToday.Checked = True Then
 
-            labToday.Text = suffix & "-" & WholeWord_Frm & "-" & ThisYear_Frm
+            labToday.Text = dayPart & "-" & ShortMonth_Frm & "-" & ThisYear_Frm
         End If
         If radExpiry.Checked = True Then
-            labExpiry.Text = suffix & "-" & WholeWord_Frm & "-" & ThisYear_Frm
+            labExpiry.Text = dayPart & "-" & ShortMonth_Frm & "-" & ThisYear_Frm
         End If
         If radSettlement.Checked = True Then
-            labSett.Text = suffix & "-" & WholeWord_Frm & "-" & ThisYear_Frm
+            labSett.Text = dayPart & "-" & ShortMonth_Frm & "-" & ThisYear_Frm
         End If
         If labToday.Text <> "" Then
             TodayDate = DateValue(labToday.Text)
@@ -943,8 +941,7 @@ L2:
         Dim days, daysSett As Double
         ' These are calendar days, which Pricer divides by 365.
         days = (ExpiryDate - TodayDate).TotalDays
-        Dim days1 = Format(days, "0")
-        labnExp.Text = days1
+        labnExp.Text = Format(days, "0")
         daysSett = (SettlementDate - TodayDate).TotalDays
         ' Settlement is never earlier than expiry. With expiry 30 days out and settlement 2 days
         ' out, settlement moves to expiry and both counts show 30. The label is then written in
@@ -954,8 +951,7 @@ L2:
             labSett.Text = SettlementDate
             daysSett = days
         End If
-        Dim days2 = Format(daysSett, "0")
-        labNSett.Text = days2
+        labNSett.Text = Format(daysSett, "0")
         Pricer()
     End Sub
 
