@@ -186,7 +186,7 @@ Public Class Form2
     ''' 454, since CInt rounds half to even. All three result columns reuse that start.
     ''' </summary>
     Public Sub setup_locations()
-        Dim place_from_top, place_from_left, del_hgt, hgt_opts, place_from_left_events, place_from_left_vals, place_from_left_vols, place_from_left_equity As Integer
+        Dim place_from_top, place_from_left, del_hgt, hgt_opts, half_group_step, place_from_left_labels, place_from_left_inputs, place_from_left_groups As Integer
         Me.Width = 325
         Me.Height = 695
         panEquity.Location = New Point(0, 0)
@@ -202,130 +202,129 @@ Public Class Form2
         place_from_top = 50
         del_hgt = 25
         hgt_opts = 27
-        place_from_left_events = 40
-        place_from_left_vals = 10
-        place_from_left_vols = 110
+        half_group_step = 40
+        place_from_left_labels = 10
+        place_from_left_inputs = 110
 
-        place_from_left_equity = 205
+        place_from_left_groups = 205
         place_from_left = 155
         Dim wid_opts = 115
-        Dim wid_calendar = 60
+        Dim hgt_groups = 60
 
 
         'put all points in order of Y and X coordinates/location from top to bottom
         'set equ start from top
 
-        cboType.Location = New Point(10, 10)
+        cboType.Location = New Point(place_from_left_labels, 10)
         Clone2.Location = New Point(210, 10)
 
         labCount.Location = New Point(285, 15)
-        MonthCalendar1.Location = New Point(130, 50)
+        MonthCalendar1.Location = New Point(130, place_from_top)
 
-        place_from_top = 50
-        radToday.Location = New Point(place_from_left_vals, place_from_top)
+        radToday.Location = New Point(place_from_left_labels, place_from_top)
         place_from_top += del_hgt
-        labToday.Location = New Point(place_from_left_vals, place_from_top)
+        labToday.Location = New Point(place_from_left_labels, place_from_top)
         place_from_top += del_hgt
-        radExpiry.Location = New Point(place_from_left_vals, place_from_top)
+        radExpiry.Location = New Point(place_from_left_labels, place_from_top)
         place_from_top += del_hgt
-        labExpiry.Location = New Point(place_from_left_vals, place_from_top)
+        labExpiry.Location = New Point(place_from_left_labels, place_from_top)
         place_from_top += del_hgt
-        radSettlement.Location = New Point(place_from_left_vals, place_from_top)
+        radSettlement.Location = New Point(place_from_left_labels, place_from_top)
         place_from_top += del_hgt
-        labSett.Location = New Point(place_from_left_vals, place_from_top)
+        labSett.Location = New Point(place_from_left_labels, place_from_top)
         place_from_top += del_hgt
         place_from_top += del_hgt
 
-        ' Group boxes use wid_calendar (60) as their height. groDom_Fgn is 25 wider and sits 25
+        ' Group boxes use hgt_groups (60) as their height. groDom_Fgn is 25 wider and sits 25
         ' further left, so all three groups end at x = 295.
-        groBuySell.Size = New Size(wid_opts - 25, wid_calendar)
-        GroPutCall.Size = New Size(wid_opts - 25, wid_calendar)
-        groDom_Fgn.Size = New Size(wid_opts, wid_calendar)
+        groBuySell.Size = New Size(wid_opts - 25, hgt_groups)
+        GroPutCall.Size = New Size(wid_opts - 25, hgt_groups)
+        groDom_Fgn.Size = New Size(wid_opts, hgt_groups)
 
         Dim locy = place_from_top
-        groBuySell.Location = New Point(place_from_left_equity, locy)
-        ' The option groups are spaced 2 × place_from_left_events = 80 apart, at y = 225, 305 and
+        groBuySell.Location = New Point(place_from_left_groups, locy)
+        ' The option groups are spaced 2 × half_group_step = 80 apart, at y = 225, 305 and
         ' 385.
-        locy += 2 * place_from_left_events
-        GroPutCall.Location = New Point(place_from_left_equity, locy)
-        locy += 2 * place_from_left_events
+        locy += 2 * half_group_step
+        GroPutCall.Location = New Point(place_from_left_groups, locy)
+        locy += 2 * half_group_step
         groDom_Fgn.Location = New Point(180, locy)
 
         locy = place_from_top
-        labSpot.Location = New Point(place_from_left_vals, locy)
-        txtSpot.Location = New Point(place_from_left_vols, locy)
+        labSpot.Location = New Point(place_from_left_labels, locy)
+        txtSpot.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labStrike.Location = New Point(place_from_left_vals, locy)
-        txtStrike.Location = New Point(place_from_left_vols, locy)
+        labStrike.Location = New Point(place_from_left_labels, locy)
+        txtStrike.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labR.Location = New Point(place_from_left_vals, locy)
-        txtR.Location = New Point(place_from_left_vols, locy)
+        labR.Location = New Point(place_from_left_labels, locy)
+        txtR.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labD.Location = New Point(place_from_left_vals, locy)
-        txtD.Location = New Point(place_from_left_vols, locy)
+        labD.Location = New Point(place_from_left_labels, locy)
+        txtD.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labVol.Location = New Point(place_from_left_vals, locy)
-        txtVol.Location = New Point(place_from_left_vols, locy)
+        labVol.Location = New Point(place_from_left_labels, locy)
+        txtVol.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labQ.Location = New Point(place_from_left_vals, locy)
-        txtQ.Location = New Point(place_from_left_vols, locy)
+        labQ.Location = New Point(place_from_left_labels, locy)
+        txtQ.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labExpiryDays.Location = New Point(place_from_left_vals, locy)
-        labnExp.Location = New Point(place_from_left_vols, locy)
+        labExpiryDays.Location = New Point(place_from_left_labels, locy)
+        labnExp.Location = New Point(place_from_left_inputs, locy)
         locy += hgt_opts
-        labSettleDays.Location = New Point(place_from_left_vals, locy)
-        labNSett.Location = New Point(place_from_left_vols, locy)
+        labSettleDays.Location = New Point(place_from_left_labels, locy)
+        labNSett.Location = New Point(place_from_left_inputs, locy)
 
         locy = CInt(locy + hgt_opts * 1.5)
         Dim locy0 = locy
-        Label6.Location = New Point(place_from_left_vals, locy)
+        Label6.Location = New Point(place_from_left_labels, locy)
         eqPrice.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label5.Location = New Point(place_from_left_vals, locy)
+        Label5.Location = New Point(place_from_left_labels, locy)
         eqMarketValue.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label4.Location = New Point(place_from_left_vals, locy)
+        Label4.Location = New Point(place_from_left_labels, locy)
         eqDelta.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label3.Location = New Point(place_from_left_vals, locy)
+        Label3.Location = New Point(place_from_left_labels, locy)
         eqDeltaShares.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label2.Location = New Point(place_from_left_vals, locy)
+        Label2.Location = New Point(place_from_left_labels, locy)
         eqF.Location = New Point(place_from_left, locy)
 
         locy = locy0
-        Label11.Location = New Point(place_from_left_vals, locy)
+        Label11.Location = New Point(place_from_left_labels, locy)
         fuPrice.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label10.Location = New Point(place_from_left_vals, locy)
+        Label10.Location = New Point(place_from_left_labels, locy)
         fuMarketValue.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label9.Location = New Point(place_from_left_vals, locy)
+        Label9.Location = New Point(place_from_left_labels, locy)
         fuDelta.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label8.Location = New Point(place_from_left_vals, locy)
+        Label8.Location = New Point(place_from_left_labels, locy)
         fuDeltaContracts.Location = New Point(place_from_left, locy)
 
         locy = locy0
-        Label15.Location = New Point(place_from_left_vals, locy)
+        Label15.Location = New Point(place_from_left_labels, locy)
         fxPrice.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label14.Location = New Point(place_from_left_vals, locy)
+        Label14.Location = New Point(place_from_left_labels, locy)
         fxMarketValue.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label13.Location = New Point(place_from_left_vals, locy)
+        Label13.Location = New Point(place_from_left_labels, locy)
         fxDelta.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label12.Location = New Point(place_from_left_vals, locy)
+        Label12.Location = New Point(place_from_left_labels, locy)
         fxSpotDeltaAmount.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label7.Location = New Point(place_from_left_vals, locy)
+        Label7.Location = New Point(place_from_left_labels, locy)
         fxForwardDelta.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label16.Location = New Point(place_from_left_vals, locy)
+        Label16.Location = New Point(place_from_left_labels, locy)
         fxForwardDeltaAmount.Location = New Point(place_from_left, locy)
         locy += hgt_opts
-        Label17.Location = New Point(place_from_left_vals, locy)
+        Label17.Location = New Point(place_from_left_labels, locy)
         fxForward.Location = New Point(place_from_left, locy)
     End Sub
     ''' <summary>
